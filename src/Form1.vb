@@ -518,7 +518,7 @@ Public Class Form1
     ''' Whole hours and the leftover minutes are each padded to two digits. For example, 135 gives
     ''' "02:15".
     ''' </summary>
-    Private Function ConvertMinutesToHHMM(totalMinutes As Integer) As String
+    Public Function ConvertMinutesToHHMM(totalMinutes As Integer) As String
         Dim hours As Integer = totalMinutes \ 60
         Dim minutes As Integer = totalMinutes Mod 60
         Return hours.ToString("00") & ":" & minutes.ToString("00")
@@ -542,7 +542,7 @@ Public Class Form1
         Dim fileLines() As String = ReadFileLines(workingDirectory & "MyItems.txt")
         For Each line As String In fileLines
             If InStr(line, "," & code & ",") Then
-                myTitle = Split(line, ",")(2)
+                myTitle = Split(line, ",")(2).Replace("#/#", ",")
                 Exit For
             End If
         Next
@@ -553,7 +553,7 @@ Public Class Form1
         Dim fileLines() As String = ReadFileLines(workingDirectory & "MyItems.txt")
         For Each line As String In fileLines
             If InStr(line, "," & code & ",") Then
-                myDetails = Split(line, ",")(3)
+                myDetails = Split(line, ",")(3).Replace("#/#", ",")
                 Exit For
             End If
         Next
