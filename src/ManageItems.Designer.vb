@@ -37,6 +37,7 @@ Partial Class ManageItems
         Me.DataGridView1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column3, Me.Column4, Me.Column5})
         Me.DataGridView1.Location = New System.Drawing.Point(12, 12)
@@ -48,31 +49,31 @@ Partial Class ManageItems
         '
         Me.Column1.HeaderText = "Type"
         Me.Column1.Name = "Column1"
-        Me.Column1.Width = 150
+        Me.Column1.FillWeight = 150.0!
         '
         'Column2
         '
         Me.Column2.HeaderText = "Code"
         Me.Column2.Name = "Column2"
-        Me.Column2.Width = 120
+        Me.Column2.FillWeight = 120.0!
         '
         'Column3
         '
         Me.Column3.HeaderText = "Title"
         Me.Column3.Name = "Column3"
-        Me.Column3.Width = 300
+        Me.Column3.FillWeight = 300.0!
         '
         'Column4
         '
         Me.Column4.HeaderText = "Details"
         Me.Column4.Name = "Column4"
-        Me.Column4.Width = 300
+        Me.Column4.FillWeight = 300.0!
         '
         'Column5
         '
         Me.Column5.HeaderText = "0 Minutes"
         Me.Column5.Name = "Column5"
-        Me.Column5.Width = 120
+        Me.Column5.FillWeight = 120.0!
         '
         'Button1
         '
