@@ -48,22 +48,22 @@ Partial Class WeekView
         'ColumnHeader1
         '
         Me.ColumnHeader1.Text = "Item Type"
-        Me.ColumnHeader1.Width = 200
+        Me.ColumnHeader1.Width = 130
         '
         'ColumnHeader2
         '
         Me.ColumnHeader2.Text = "Item Name"
-        Me.ColumnHeader2.Width = 340
+        Me.ColumnHeader2.Width = 250
         '
         'ColumnHeader3
         '
         Me.ColumnHeader3.Text = "Item Code"
-        Me.ColumnHeader3.Width = 150
+        Me.ColumnHeader3.Width = 90
         '
         'ColumnHeader4
         '
         Me.ColumnHeader4.Text = "Time Booked"
-        Me.ColumnHeader4.Width = 150
+        Me.ColumnHeader4.Width = 110
         '
         'Label1
         '
