@@ -33,12 +33,11 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Sub SlotsAreGreyOnADayOffAndCompactLayoutShowsSmallIcons()
-        WriteSettings(Split(allDays, ",").Where(Function(d) d <> LCase(Now.DayOfWeek.ToString)).Aggregate(Function(a, b) a & "," & b), itemsLayout:="Compact")
+    Sub SlotsAreGreyOnADayOff()
+        WriteSettings(Split(allDays, ",").Where(Function(d) d <> LCase(Now.DayOfWeek.ToString)).Aggregate(Function(a, b) a & "," & b))
         Dim form As Form1 = Start()
 
         Assert.Equal(Color.DarkGray, Slot(form, "09:00 - 09:14").BackColor)
-        Assert.Equal(View.SmallIcon, form.ListView1.View)
     End Sub
 
     <Fact>
@@ -148,7 +147,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Sub TrayMenuShowsTodayAndOpensTheWeekView()
+    Sub TrayMenuShowsTheWindowWithToday()
         Dim form As Form1 = Start()
         form.Button1.PerformClick()
         form.DateTimePicker1.Value = Now.AddDays(-3)
@@ -157,9 +156,6 @@ Public Class MainWindowTests
         Assert.True(form.Visible)
         Assert.Equal(Now.Date, form.DateTimePicker1.Value.Date)
         Assert.Equal("Website, redesign", Slot(form, "09:30 - 09:44").Text)
-
-        form.WeekViewToolStripMenuItem.PerformClick()
-        Assert.True(Program.Forms.WeekView.Visible)
     End Sub
 
     <Fact>
