@@ -56,6 +56,7 @@ Public Class Form1
 
             If IO.File.Exists(workingDirectory & "Settings.txt") Then
                 LoadSettings()
+                BuildSlots()
                 loadItems()
                 populateData()
             Else
@@ -429,9 +430,12 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing the window only hides it. The process ends only through the End statements.
-        e.Cancel = True
-        Me.Hide()
+        ' Closing the window only hides it. Other close requests, such as a Windows logoff or
+        ' shutdown, go ahead.
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
     Sub populateData(Optional ByVal customDate As Date = Nothing)
         ' Clear all TextBoxes in the TableLayoutPanel

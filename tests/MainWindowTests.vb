@@ -112,6 +112,9 @@ Public Class MainWindowTests
         form.Close()
         Assert.False(form.Visible)
         Assert.False(form.IsDisposed)
+        Dim shutdown As New FormClosingEventArgs(CloseReason.WindowsShutDown, False)
+        Raise(form, "OnFormClosing", shutdown)
+        Assert.False(shutdown.Cancel)
     End Sub
 
     <Fact>
