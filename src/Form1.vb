@@ -127,12 +127,10 @@ Public Class Form1
                 controlTable.Height = 40
 
                 Dim lbl As New Label()
-                Dim time2 As Date = DateTime.Parse("00:00")
                 ' The end label is the start plus 14 minutes, so slots read 00:00 - 00:14, 00:15 -
                 ' 00:29 and so on. The labels never overlap, and the saved label doubles as the
                 ' slot key.
-                time2 = time2.AddMinutes(time + 14)
-                Dim endTime As Date = time2.ToString("HH:mm")
+                Dim endTime As Date = DateTime.Parse("00:00").AddMinutes(time + 14)
                 lbl.Text = DateTime.Parse("00:00").AddMinutes(time).ToString("HH:mm") & " - " & endTime.ToString("HH:mm")
                 lbl.Font = New Font("Arial", lblFontSize)
 
@@ -145,13 +143,13 @@ Public Class Form1
                     custTextBox.BackColor = Color.DarkGray
                     custTextBox.OriginalColor = Color.DarkGray
                 Else
-                    Dim label2 As Date = DateTime.Parse("00:00").AddMinutes(time).ToString("HH:mm")
-                    Dim label2EndTime As Date = DateTime.Parse("00:00").AddMinutes(time + 14).ToString("HH:mm")
+                    Dim slotStart As Date = DateTime.Parse("00:00").AddMinutes(time)
+                    Dim slotEnd As Date = DateTime.Parse("00:00").AddMinutes(time + 14)
                     ' Both sides are zero-padded 24-hour "HH:mm" strings, so comparing them as
                     ' text gives clock order. For example, "08:45" >= "08:30" and "16:59" <=
                     ' "17:00". A slot is pink only when its start and its last minute both fall
                     ' inside the working day.
-                    If label2.ToString("HH:mm") >= workDayStart.ToString("HH:mm") AndAlso label2EndTime.ToString("HH:mm") <= workDayEnd.ToString("HH:mm") Then
+                    If slotStart.ToString("HH:mm") >= workDayStart.ToString("HH:mm") AndAlso slotEnd.ToString("HH:mm") <= workDayEnd.ToString("HH:mm") Then
                         custTextBox.BackColor = Color.LightPink
                         custTextBox.OriginalColor = Color.LightPink
                     Else
