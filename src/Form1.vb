@@ -462,13 +462,13 @@ Public Class Form1
                     Dim code As String = parts(2)
                     ' This relies on every stored line having at least five fields, with an
                     ' integer in the fifth.
-                    Dim timeValueExists As Integer = parts(4)
+                    Dim timeValue As Integer = parts(4)
                     '' Load data in the textboxes
-                    For Each tablelayoutpanel As TableLayoutPanel In TableLayoutPanel1.Controls
+                    For Each tableLayoutPanel As TableLayoutPanel In TableLayoutPanel1.Controls
                         Dim textBox As CustomTextBox = Nothing
-                        For Each txt2 As Control In tablelayoutpanel.Controls
-                            If TypeOf txt2 Is Label AndAlso txt2.Text = lbl Then
-                                textBox = tablelayoutpanel.Controls.OfType(Of CustomTextBox)().FirstOrDefault()
+                        For Each slotControl As Control In tableLayoutPanel.Controls
+                            If TypeOf slotControl Is Label AndAlso slotControl.Text = lbl Then
+                                textBox = tableLayoutPanel.Controls.OfType(Of CustomTextBox)().FirstOrDefault()
                             End If
                         Next
 
@@ -476,8 +476,8 @@ Public Class Form1
                             ' Set textBox data here
                             textBox.Text = getTitleFromCode(code)
                             textBox.Tag = code
-                            textBox.timeValue = timeValueExists
-                            toolTip.SetToolTip(textBox, $"Code: {code}{vbCrLf}Title: {textBox.Text}{vbCrLf}Details: {getDetailsFromCode(code)}{vbCrLf}Time Value: {timeValueExists}")
+                            textBox.timeValue = timeValue
+                            toolTip.SetToolTip(textBox, $"Code: {code}{vbCrLf}Title: {textBox.Text}{vbCrLf}Details: {getDetailsFromCode(code)}{vbCrLf}Time Value: {timeValue}")
                         End If
 
                     Next
@@ -497,8 +497,8 @@ Public Class Form1
 
         For Each tableLayoutPanel As TableLayoutPanel In TableLayoutPanel1.Controls
             Dim textBox As CustomTextBox = Nothing
-            For Each control2 As Control In tableLayoutPanel.Controls
-                If TypeOf control2 Is CustomTextBox Then
+            For Each slotControl As Control In tableLayoutPanel.Controls
+                If TypeOf slotControl Is CustomTextBox Then
                     textBox = tableLayoutPanel.Controls.OfType(Of CustomTextBox)().FirstOrDefault()
                 End If
             Next
