@@ -213,16 +213,11 @@ Public Class Form1
                                                           ' custTextBox is declared inside the loop, so each
                                                           ' handler closes over its own slot's box.
                                                           If custTextBox.Text <> "" Then
-                                                              ' Create a ListViewItem with the desired item
-                                                              Dim listViewItem As New ListViewItem()
-                                                              listViewItem.Text = custTextBox.Text
-                                                              listViewItem.Tag = custTextBox.Tag
-                                                              listViewItem.ToolTipText = toolTip.GetToolTip(custTextBox)
-                                                              ' Create a DataObject and set the ListViewItem as data
+                                                              ' Create a DataObject and set the slot's data on it
                                                               Dim dataObject As New DataObject()
-                                                              dataObject.SetData(DataFormats.Text, listViewItem.Text)
-                                                              dataObject.SetData("TagData", listViewItem.Tag)
-                                                              dataObject.SetData("ToolTipData", listViewItem.ToolTipText)
+                                                              dataObject.SetData(DataFormats.Text, custTextBox.Text)
+                                                              dataObject.SetData("TagData", custTextBox.Tag)
+                                                              dataObject.SetData("ToolTipData", toolTip.GetToolTip(custTextBox))
                                                               dataObject.SetData("timeValue", custTextBox.timeValue)
                                                               ' Start the drag-and-drop operation
                                                               custTextBox.DoDragDrop(dataObject, DragDropEffects.Copy)
