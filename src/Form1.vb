@@ -300,9 +300,9 @@ Public Class Form1
                 End If
             Next
         Else
-            Dim x As MsgBoxResult
-            x = MsgBox("You need to add some items before you can use TimeTracker Lite.  Click OK to enter items.", MsgBoxStyle.OkCancel)
-            If x = vbOK Then
+            Dim answer As MsgBoxResult
+            answer = MsgBox("You need to add some items before you can use TimeTracker Lite.  Click OK to enter items.", MsgBoxStyle.OkCancel)
+            If answer = vbOK Then
                 ' ManageItems is shown modally and loadItems does not reload afterwards, so new
                 ' items appear only after a Refresh.
                 ManageItems.ShowDialog()
@@ -620,9 +620,9 @@ Public Class Form1
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
-        Dim x As MsgBoxResult
-        x = MsgBox("Are you sure you want to exit TimeTracker Lite?", MsgBoxStyle.YesNoCancel, "Exit TimeTracker Lite?")
-        If x = vbYes Then
+        Dim answer As MsgBoxResult
+        answer = MsgBox("Are you sure you want to exit TimeTracker Lite?", MsgBoxStyle.YesNoCancel, "Exit TimeTracker Lite?")
+        If answer = vbYes Then
             End
         End If
     End Sub
