@@ -144,12 +144,11 @@ Public Class Form1
                     custTextBox.OriginalColor = Color.DarkGray
                 Else
                     Dim slotStart As Date = DateTime.Parse("00:00").AddMinutes(time)
-                    Dim slotEnd As Date = DateTime.Parse("00:00").AddMinutes(time + 14)
                     ' Both sides are zero-padded 24-hour "HH:mm" strings, so comparing them as
                     ' text gives clock order. For example, "08:45" >= "08:30" and "16:59" <=
                     ' "17:00". A slot is pink only when its start and its last minute both fall
                     ' inside the working day.
-                    If slotStart.ToString("HH:mm") >= workDayStart.ToString("HH:mm") AndAlso slotEnd.ToString("HH:mm") <= workDayEnd.ToString("HH:mm") Then
+                    If slotStart.ToString("HH:mm") >= workDayStart.ToString("HH:mm") AndAlso endTime.ToString("HH:mm") <= workDayEnd.ToString("HH:mm") Then
                         custTextBox.BackColor = Color.LightPink
                         custTextBox.OriginalColor = Color.LightPink
                     Else
